@@ -5,7 +5,7 @@ Imports Microsoft.Web.Services3.Security.Tokens
 Module MainModule
   Private Const USER_NAME As String = "SampleUserA"
   Private Const PASSWORD As String = "password"
-  Private Const SERVICE_URL As String = "http://203.0.113.10:8080/deve/soapservices/taltarix_02/taltarix.ashx"
+  Private ReadOnly SERVICE_URL As String = My.Settings.ServiceUrl
   Private Const SERVICE_SOAP_ACTOR As String = "http://www.records-service.example/IS/02"
 
   <STAThread()> _

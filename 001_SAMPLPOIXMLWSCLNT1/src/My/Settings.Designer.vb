@@ -53,6 +53,15 @@ Namespace My
                 Return CType(Me("SAMPLPOIXMLWSCLNT1_PersonOtherIDService_PersonOtherIDService_3_1"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://203.0.113.10:8080/deve/soapservices/taltarix_02/taltarix.ashx")>  _
+        Public ReadOnly Property ServiceUrl() As String
+            Get
+                Return CType(Me("ServiceUrl"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
