@@ -32,6 +32,7 @@ Public Class WebServicesClientProtocol
             AddElement(usernameToken, "wsse", "Password", WsseNamespace, token.Password).SetAttribute("Type", PasswordTextType)
         Next
         Dim addressing = RequestSoapContext.Addressing
+        ' The WS-Addressing headers are built under one element, then each goes out on its own.
         Dim headers = document.CreateElement("Headers")
         AddElement(headers, "wsa", "Action", WsaNamespace, message.Action)
         AddElement(headers, "wsa", "MessageID", WsaNamespace, "urn:uuid:" & Guid.NewGuid().ToString())
