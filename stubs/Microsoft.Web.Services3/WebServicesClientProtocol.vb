@@ -25,23 +25,24 @@ Public Class WebServicesClientProtocol
 
     Protected Overrides Function GetWriterForMessage(message As SoapClientMessage, bufferSize As Integer) As XmlWriter
         Dim document As New XmlDocument()
-        Dim security = document.CreateElement("wsse", "Security", WsseNamespace)
+        Dim security = NewElement(document, "wsse", "Security", WsseNamespace, Nothing)
         For Each token In RequestSoapContext.Security.Tokens
             Dim usernameToken = AddElement(security, "wsse", "UsernameToken", WsseNamespace, Nothing)
             AddElement(usernameToken, "wsse", "Username", WsseNamespace, token.Username)
             AddElement(usernameToken, "wsse", "Password", WsseNamespace, token.Password).SetAttribute("Type", PasswordTextType)
         Next
         Dim addressing = RequestSoapContext.Addressing
-        ' The WS-Addressing headers are built under one element, then each goes out on its own.
-        Dim headers = document.CreateElement("Headers")
-        AddElement(headers, "wsa", "Action", WsaNamespace, message.Action)
-        AddElement(headers, "wsa", "MessageID", WsaNamespace, "urn:uuid:" & Guid.NewGuid().ToString())
-        AddElement(headers, "wsa", "To", WsaNamespace, If(addressing.Destination Is Nothing, Url, addressing.Destination.Address.OriginalString))
+        Dim headers As New List(Of XmlElement) From {
+            security,
+            NewElement(document, "wsa", "Action", WsaNamespace, message.Action),
+            NewElement(document, "wsa", "MessageID", WsaNamespace, "urn:uuid:" & Guid.NewGuid().ToString()),
+            NewElement(document, "wsa", "To", WsaNamespace, If(addressing.Destination Is Nothing, Url, addressing.Destination.Address.OriginalString))}
         If addressing.ReplyTo IsNot Nothing Then
-            AddElement(AddElement(headers, "wsa", "ReplyTo", WsaNamespace, Nothing), "wsa", "Address", WsaNamespace, addressing.ReplyTo.Address.OriginalString)
+            Dim replyTo = NewElement(document, "wsa", "ReplyTo", WsaNamespace, Nothing)
+            AddElement(replyTo, "wsa", "Address", WsaNamespace, addressing.ReplyTo.Address.OriginalString)
+            headers.Add(replyTo)
         End If
-        message.Headers.Add(New SoapUnknownHeader With {.Element = security})
-        For Each header As XmlElement In headers.ChildNodes
+        For Each header In headers
             message.Headers.Add(New SoapUnknownHeader With {.Element = header})
         Next
         Return MyBase.GetWriterForMessage(message, bufferSize)
@@ -52,10 +53,13 @@ Public Class WebServicesClientProtocol
         Return MyBase.GetReaderForMessage(message, bufferSize)
     End Function
 
+    Private Shared Function NewElement(document As XmlDocument, prefix As String, name As String, ns As String, text As String) As XmlElement
+        Dim element = document.CreateElement(prefix, name, ns)
+        If text IsNot Nothing Then element.InnerText = text
+        Return element
+    End Function
+
     Private Shared Function AddElement(parent As XmlElement, prefix As String, name As String, ns As String, text As String) As XmlElement
-        Dim child = parent.OwnerDocument.CreateElement(prefix, name, ns)
-        If text IsNot Nothing Then child.InnerText = text
-        parent.AppendChild(child)
-        Return child
+        Return CType(parent.AppendChild(NewElement(parent.OwnerDocument, prefix, name, ns, text)), XmlElement)
     End Function
 End Class

@@ -17,8 +17,6 @@ Module RecordsService
         Public RetrievalCode As String
         Public MessageID As String
         Public PulledCount As Integer
-        Public EFileID As String
-        Public SubmittingAgencyORI As String
         Public Response As XElement
     End Class
 
@@ -106,8 +104,7 @@ Module RecordsService
         If Not received Then
             outcome &= "not received, the submission has no EFileID"
         ElseIf retrievalCode IsNot Nothing Then
-            Dim message As New HeldMessage With {.RetrievalCode = retrievalCode, .MessageID = "urn:uuid:" & Guid.NewGuid().ToString(),
-                .EFileID = eFileID, .SubmittingAgencyORI = submittingAgencyORI, .Response = response}
+            Dim message As New HeldMessage With {.RetrievalCode = retrievalCode, .MessageID = "urn:uuid:" & Guid.NewGuid().ToString(), .Response = response}
             held.Add(message)
             outcome &= decision.Name.LocalName & ", held under " & retrievalCode & " as " & message.MessageID
         Else
@@ -128,8 +125,8 @@ Module RecordsService
         End If
         Dim message = messages(0)
         message.PulledCount += 1
-        replyHeaders.Add(<EFileID xmlns="http://www.courts.state.mn.us/CourtXML/3"><ID><%= message.EFileID %></ID></EFileID>)
-        replyHeaders.Add(<SubmittingAgencyORI xmlns="http://www.courts.state.mn.us/CourtXML/3"><ID><%= message.SubmittingAgencyORI %></ID></SubmittingAgencyORI>)
+        replyHeaders.Add(New XElement(message.Response.Element(Court + "EFileID")))
+        replyHeaders.Add(New XElement(message.Response.Element(Court + "SubmittingAgencyORI")))
         outcome = "RetrievalCode=" & retrievalCode & ": pulled " & message.MessageID & " (pull " & message.PulledCount & "), " &
             (messages.Count - 1) & " more held"
         Return <PullReply xmlns="http://www.courts.state.mn.us/CourtXML/3">
