@@ -21,7 +21,7 @@ Public Class ProgramTests
         Dim run = Harness.Run(program, "SUBMIT")
 
         Assert.True(run.ExitCode = 0, run.Output)
-        Assert.StartsWith("SubmitAddPersonOtherID user=SampleUserA to=http://www.records-service.example/IS/02 ", service.NextLine())
+        Assert.StartsWith("SubmitAddPersonOtherID user=SampleUserA (PasswordDigest) to=http://www.records-service.example/IS/02 ", service.NextLine())
         Dim response = CType(PullMyResponse().Item, PullReplyAddPersonOtherIDResponse)
         Assert.Equal("POITEST00002", response.EFileID.ID)
         Assert.Equal("2297698", CType(CType(response.Item, PullReplyAddPersonOtherIDResponseAcceptedByCourt).Item, PersonIDType).ID)
@@ -37,8 +37,9 @@ Public Class ProgramTests
         Dim run = Harness.Run(program)
 
         Assert.True(run.ExitCode = 0, run.Output)
-        Dim released = Enumerable.Range(0, 4).Select(Function(i) service.NextLine()).Count(Function(line) line.EndsWith(": released"))
-        Assert.Equal(2, released)
+        Dim lines = Enumerable.Range(0, 4).Select(Function(i) service.NextLine()).ToArray()
+        Assert.Equal(2, lines.Count(Function(line) line.EndsWith(": released")))
+        Assert.All(lines, Sub(line) Assert.Contains(" user=SampleUserA (PasswordDigest) ", line))
         Dim reply = PullMyResponse()
         Assert.Equal(0, reply.RemainingMessagesCount)
         Assert.Null(reply.Item)

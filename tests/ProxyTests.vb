@@ -18,7 +18,7 @@ Public Class ProxyTests
         wse.HoldResponseValue = New HoldResponse With {.RetrievalCode = "WseCode"}
 
         Assert.True(wse.SubmitAddPersonOtherID(Submission("POITEST00010", "test10")))
-        Assert.StartsWith("SubmitAddPersonOtherID user=SampleUserB to=urn:records:actor EFileID=POITEST00010 ", service.NextLine())
+        Assert.StartsWith("SubmitAddPersonOtherID user=SampleUserB (PasswordText) to=urn:records:actor EFileID=POITEST00010 ", service.NextLine())
         Dim reply = wse.PullHeldPersonOtherIDResponse(New PullRequest With {.RetrievalCode = "WseCode"})
         Assert.Equal("POITEST00010", wse.EFileIDValue.ID)
         Assert.Equal("MN069033A", wse.SubmittingAgencyORIValue.ID)

@@ -21,7 +21,7 @@ Module MainModule
     Dim objService As New PersonOtherIDService.PersonOtherIDService_3_1Wse()
     Dim objSoapContext As SoapContext
     Dim objAddPersonOtherID As PersonOtherIDService.AddPersonOtherID
-    Dim objUsernameToken As New UsernameToken(USER_NAME, PASSWORD, PasswordOption.SendPlainText)
+    Dim objUsernameToken As New UsernameToken(USER_NAME, PASSWORD, PasswordOption.SendHashed)
     Dim objEndpointReference As EndpointReference
     Dim objHoldResponse As PersonOtherIDService.HoldResponse
 
@@ -63,7 +63,7 @@ Module MainModule
   Public Sub PullResponses()
     Dim objService As New PersonOtherIDService.PersonOtherIDService_3_1Wse()
     Dim objSoapContext As SoapContext
-    Dim objUsernameToken As New UsernameToken(USER_NAME, PASSWORD, PasswordOption.SendPlainText)
+    Dim objUsernameToken As New UsernameToken(USER_NAME, PASSWORD, PasswordOption.SendHashed)
     Dim objPullRequest As PersonOtherIDService.PullRequest
     Dim objPullReply As PersonOtherIDService.PullReply
     Dim objEndpointReference As EndpointReference
@@ -101,7 +101,7 @@ Module MainModule
   Public Sub ReleaseResponse(aobjPullReply As PersonOtherIDService.PullReply)
     Dim objService As New PersonOtherIDService.PersonOtherIDService_3_1Wse()
     Dim objSoapContext As SoapContext
-    Dim objUsernameToken As New UsernameToken(USER_NAME, PASSWORD, PasswordOption.SendPlainText)
+    Dim objUsernameToken As New UsernameToken(USER_NAME, PASSWORD, PasswordOption.SendHashed)
     Dim objReleaseRequest As PersonOtherIDService.ReleaseRequest
     Dim objReleaseReply As PersonOtherIDService.ReleaseReply
     Dim objEndpointReference As EndpointReference

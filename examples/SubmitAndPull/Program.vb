@@ -4,7 +4,7 @@
 Module Program
     Sub Main(args As String())
         Dim submitter As New PersonOtherIDService_3_1Wse()
-        submitter.RequestSoapContext.Security.Tokens.Add(New UsernameToken("SampleUserA", "password", PasswordOption.SendPlainText))
+        submitter.RequestSoapContext.Security.Tokens.Add(New UsernameToken("SampleUserA", "password", PasswordOption.SendHashed))
         submitter.HoldResponseValue = New HoldResponse With {.RetrievalCode = args(0)}
         Dim received = submitter.SubmitAddPersonOtherID(New AddPersonOtherID With {
             .schemaVersion = "3:1",

@@ -14,15 +14,18 @@ End Namespace
 Namespace Security.Tokens
     Public Enum PasswordOption
         SendPlainText
+        SendHashed
     End Enum
 
     Public Class UsernameToken
         Friend ReadOnly Username As String
         Friend ReadOnly Password As String
+        Friend ReadOnly PasswordOption As PasswordOption
 
         Public Sub New(username As String, password As String, passwordOption As PasswordOption)
             Me.Username = username
             Me.Password = password
+            Me.PasswordOption = passwordOption
         End Sub
     End Class
 End Namespace

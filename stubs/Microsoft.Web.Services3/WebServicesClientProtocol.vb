@@ -1,11 +1,14 @@
 ' A stand-in for WSE 3.0 (Microsoft.Web.Services3): the base class of the WSE proxies. Each call
-' carries the request context's UsernameTokens in a WS-Security header and WS-Addressing headers,
-' and goes to the Destination's via address when one is set.
+' carries the request context's UsernameTokens in a WS-Security header (a SendHashed password as the
+' UsernameToken profile's digest, with its Nonce and Created) and WS-Addressing headers, and goes
+' to the Destination's via address when one is set.
 Public Class WebServicesClientProtocol
     Inherits SoapHttpClientProtocol
 
     Private Const WsseNamespace As String = "http://docs.oasis-open.org/wss/2004/01/oasis-200401-wss-wssecurity-secext-1.0.xsd"
     Private Const PasswordTextType As String = "http://docs.oasis-open.org/wss/2004/01/oasis-200401-wss-username-token-profile-1.0#PasswordText"
+    Private Const PasswordDigestType As String = "http://docs.oasis-open.org/wss/2004/01/oasis-200401-wss-username-token-profile-1.0#PasswordDigest"
+    Private Const WsuNamespace As String = "http://docs.oasis-open.org/wss/2004/01/oasis-200401-wss-wssecurity-utility-1.0.xsd"
     Private Const WsaNamespace As String = "http://schemas.xmlsoap.org/ws/2004/08/addressing"
 
     Private lastResponseContext As SoapContext
@@ -29,7 +32,22 @@ Public Class WebServicesClientProtocol
         For Each token In RequestSoapContext.Security.Tokens
             Dim usernameToken = AddElement(security, "wsse", "UsernameToken", WsseNamespace, Nothing)
             AddElement(usernameToken, "wsse", "Username", WsseNamespace, token.Username)
-            AddElement(usernameToken, "wsse", "Password", WsseNamespace, token.Password).SetAttribute("Type", PasswordTextType)
+            If token.PasswordOption = PasswordOption.SendHashed Then
+                Dim nonce(15) As Byte
+                Using random = Global.System.Security.Cryptography.RandomNumberGenerator.Create()
+                    random.GetBytes(nonce)
+                End Using
+                Dim created = DateTime.UtcNow.ToString("yyyy-MM-dd\THH:mm:ss\Z")
+                Dim digest As Byte()
+                Using sha1 = Global.System.Security.Cryptography.SHA1.Create()
+                    digest = sha1.ComputeHash(nonce.Concat(Text.Encoding.UTF8.GetBytes(created & token.Password)).ToArray())
+                End Using
+                AddElement(usernameToken, "wsse", "Password", WsseNamespace, Convert.ToBase64String(digest)).SetAttribute("Type", PasswordDigestType)
+                AddElement(usernameToken, "wsse", "Nonce", WsseNamespace, Convert.ToBase64String(nonce))
+                AddElement(usernameToken, "wsu", "Created", WsuNamespace, created)
+            Else
+                AddElement(usernameToken, "wsse", "Password", WsseNamespace, token.Password).SetAttribute("Type", PasswordTextType)
+            End If
         Next
         Dim addressing = RequestSoapContext.Addressing
         Dim headers As New List(Of XmlElement) From {

@@ -1,6 +1,7 @@
 ' A stand-in for the records service (binding PersonOtherIDService_3_1Soap), which isn't here. It
 ' listens on the prefix given as its argument, answers the three SOAP 1.1 operations from the
-' responses that it holds in memory, and prints one line for each request.
+' responses that it holds in memory, and prints one line for each request, with the user and the
+' form of its password.
 Module RecordsService
     Private ReadOnly Soap As XNamespace = "http://schemas.xmlsoap.org/soap/envelope/"
     Private ReadOnly Court As XNamespace = "http://www.courts.state.mn.us/CourtXML/3"
@@ -38,6 +39,8 @@ Module RecordsService
         Dim action = If(context.Request.Headers("SOAPAction"), "").Trim(""""c)
         Dim operation = If(action.StartsWith(ActionPrefix), action.Substring(ActionPrefix.Length), action)
         Dim user = If(header?.Descendants(Wsse + "Username").FirstOrDefault()?.Value, "none")
+        Dim passwordType = header?.Descendants(Wsse + "Password").FirstOrDefault()?.Attribute("Type")?.Value
+        If passwordType IsNot Nothing Then user &= " (" & passwordType.Substring(passwordType.IndexOf("#"c) + 1) & ")"
         Dim [to] = If(header?.Element(Wsa + "To")?.Value, "none")
         Dim replyHeaders As New List(Of XElement)
         Dim outcome As String = Nothing
