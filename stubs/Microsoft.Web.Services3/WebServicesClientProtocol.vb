@@ -34,13 +34,13 @@ Public Class WebServicesClientProtocol
             AddElement(usernameToken, "wsse", "Username", WsseNamespace, token.Username)
             If token.PasswordOption = PasswordOption.SendHashed Then
                 Dim nonce(15) As Byte
-                Using random = Global.System.Security.Cryptography.RandomNumberGenerator.Create()
+                Using random = RandomNumberGenerator.Create()
                     random.GetBytes(nonce)
                 End Using
                 Dim created = DateTime.UtcNow.ToString("yyyy-MM-dd\THH:mm:ss\Z")
                 Dim digest As Byte()
-                Using sha1 = Global.System.Security.Cryptography.SHA1.Create()
-                    digest = sha1.ComputeHash(nonce.Concat(Text.Encoding.UTF8.GetBytes(created & token.Password)).ToArray())
+                Using hash = SHA1.Create()
+                    digest = hash.ComputeHash(nonce.Concat(Text.Encoding.UTF8.GetBytes(created & token.Password)).ToArray())
                 End Using
                 AddElement(usernameToken, "wsse", "Password", WsseNamespace, Convert.ToBase64String(digest)).SetAttribute("Type", PasswordDigestType)
                 AddElement(usernameToken, "wsse", "Nonce", WsseNamespace, Convert.ToBase64String(nonce))
