@@ -68,7 +68,7 @@ Module MainModule
     Dim objPullReply As PersonOtherIDService.PullReply
     Dim objEndpointReference As EndpointReference
     Dim lngRemainingMessagesCount As Integer = 1
-    Dim elngMessagePulledCount As Integer
+    Dim lngMessagePulledCount As Integer
 
     objSoapContext = objService.RequestSoapContext()
     objSoapContext.Security.Tokens.Add(objUsernameToken)
@@ -84,9 +84,9 @@ Module MainModule
       objPullReply = objService.PullHeldPersonOtherIDResponse(objPullRequest)
       With objService.ResponseSoapContext
         lngRemainingMessagesCount = objPullReply.RemainingMessagesCount
-        elngMessagePulledCount = objPullReply.MessagePulledCount
+        lngMessagePulledCount = objPullReply.MessagePulledCount
       End With
-      If elngMessagePulledCount >= 3 Then
+      If lngMessagePulledCount >= 3 Then
         Err.Raise(-1, , "Message pulled 3 tiems")
       End If
       If Not (objPullReply.Item Is Nothing) Then
