@@ -1,4 +1,4 @@
-' Started under mono by EndpointRuleTests: Mono reads part 002's WebServiceUrl setting only from the
+' Started under mono by EndpointRuleTests: Mono reads the library's WebServiceUrl setting only from the
 ' config of a running program, here this one's App.config. It prints each proxy's Url and
 ' UseDefaultCredentials as constructed, then UseDefaultCredentials once Url is set to args(1), with
 ' UseDefaultCredentials set to True by the caller before when args(0) is "caller".

@@ -1,4 +1,4 @@
-' The endpoint rule that both proxies of part 002 share, in a program whose config names a local
+' The endpoint rule that both proxies of the library share, in a program whose config names a local
 ' endpoint (see EndpointRuleProgram).
 Public Class EndpointRuleTests
     Private Const ConfiguredUrl As String = "http://localhost:8080/deve/webservices/courtsis_02/PersonOtherIDService_3_1.asmx"

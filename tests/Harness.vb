@@ -1,5 +1,5 @@
 ' What the tests share: the built programs, a run under mono as a user starts it, and the records
-' service's stand-in on the port that part 001's App.config names, new for each test.
+' service's stand-in on the port that the program's App.config names, new for each test.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Friend Module Harness

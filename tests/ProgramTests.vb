@@ -1,9 +1,9 @@
-' Part 001 run under mono as a user starts it, against the records service's stand-in.
+' The program run under mono as a user starts it, against the records service's stand-in.
 Public Class ProgramTests
     Implements IDisposable
 
     Private ReadOnly service As New RecordsServiceStandIn()
-    Private ReadOnly program As String = BuiltProgram("001_SAMPLPOIXMLWSCLNT1/src", "SAMPLPOIXMLWSCLNT1.exe")
+    Private ReadOnly program As String = BuiltProgram("SAMPLPOIXMLWSCLNT1/src", "SAMPLPOIXMLWSCLNT1.exe")
     Private ReadOnly client As New PersonOtherIDService_3_1() With {.Url = ServiceUrl}
 
     Public Sub Dispose() Implements IDisposable.Dispose

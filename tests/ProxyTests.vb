@@ -1,4 +1,4 @@
-' Part 002's proxies against the records service's stand-in.
+' The library's proxies against the records service's stand-in.
 Public Class ProxyTests
     Implements IDisposable
 
